@@ -1,0 +1,30 @@
+' TEMPORARY skeleton so the build passes while Module2 is written; delete when Module2.vb exists.
+Module Skel_Books
+    Public NameopenedF2 As Boolean, BooksOpen As Boolean, SearchBooks As String, AviableCheck2 As String, path02 As String, ExportTxtData As String
+    Sub GetDatFiles2()
+    End Sub
+    Sub GetAllGategories2()
+    End Sub
+    Sub SearchInB()
+    End Sub
+    Sub GetCat022()
+    End Sub
+    Sub GetCat032()
+    End Sub
+    Sub GetCat042()
+    End Sub
+    Sub DataRead2()
+    End Sub
+    Sub SaveArticlesMainData2()
+    End Sub
+    Sub ImageOpen2()
+    End Sub
+    Sub DeletePicture2()
+    End Sub
+    Sub ExportBook()
+    End Sub
+    Sub MovePics2()
+    End Sub
+    Sub DeleteBook()
+    End Sub
+End Module

@@ -1,0 +1,17 @@
+#!/usr/bin/env bash
+# Builds the program and its tests, then runs the tests under mono on a virtual display.
+# Each test makes its own fresh C:/Copywriter_data tree in a new working folder.
+set -eo pipefail
+cd "$(dirname "$0")"
+dotnet build -nologo -v q Copywriter.Tests.vbproj
+runner="$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472)/xunit.console.exe"
+out=$(mktemp)
+set +e
+MONO_IOMAP=all xvfb-run -a mono "$runner" bin/Debug/net48/Copywriter.Tests.dll -parallel none -noappdomain 2>&1 | tee "$out"
+rc=${PIPESTATUS[0]}
+set -e
+total=$(sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' "$out" | tail -1)
+read -r t err failed skipped <<< "${total:-0 1 0 0}"
+echo "$((t - failed - skipped)) passed, $((failed + err)) failed, $skipped skipped"
+rm -f "$out"
+[ "$rc" -eq 0 ] && [ "$t" -gt 0 ] && [ "$((failed + err))" -eq 0 ]
