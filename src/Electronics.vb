@@ -6,6 +6,7 @@ Public Class Electronics
         Select Case MsgBox("Желаете ли да затворите Добавяне / Редактиране на Електронни Компоненти ?", vbYesNo + MsgBoxStyle.Question, "Copywriter")
             Case MsgBoxResult.Yes
                 e.Cancel = False
+                ElectronicOpen = False
             Case MsgBoxResult.No
                 e.Cancel = True
         End Select
@@ -13,6 +14,7 @@ Public Class Electronics
 
     Private Sub Electronics_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
+        ElectronicOpen = True
         Call SetGridViewer()
         Call GetDatFiles3()
 
