@@ -136,6 +136,7 @@ Public Class Electronics
         If Not Me.txtSearchElectronic.Text = "" Then
             SearchElectronic = Me.txtSearchElectronic.Text
             UCase(SearchElectronic)
+            Call GetDatFiles3()
             Call LoadByCat()
             Call SearchInEl()
         End If

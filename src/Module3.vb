@@ -37,6 +37,7 @@ Module Module3
     Public filetocopy3 As String
     Public CountImage3 As String
     Public fullPath3 As String
+    Public NewCopy As String
     Public options As Integer
     Public savedata4 As String
     Public dgvOne As String
@@ -474,7 +475,7 @@ Module Module3
         For Each file In listfil
             ' OpenData3 joins ListFiles.Text to the folder path, so the item text must be the bare
             ' file name.
-            Electronics.ListFiles.Items.Add(file)
+            Electronics.ListFiles.Items.Add(file.Name)
         Next
 
         ShowAll3()
@@ -571,8 +572,8 @@ Module Module3
 
         ' With nothing selected, ListFiles.Text is empty and the path names the folder itself.
         ' File.Exists returns False for a folder, so txtOpenFiles keeps its previous content.
-        If File.Exists("C:\Copywriter_data\Electronic\" & Electronics.ListFiles.Text) = True Then
-            Dim Chetch As New StreamReader("C:\Copywriter_data\Electronic\" & Electronics.ListFiles.Text)
+        If File.Exists("C:\Copywriter_data\electronic\" & Electronics.ListFiles.Text) = True Then
+            Dim Chetch As New StreamReader("C:\Copywriter_data\electronic\" & Electronics.ListFiles.Text)
             Electronics.txtOpenFiles.Text = Chetch.ReadToEnd()
             Chetch.Close()
             Electronics.txtOpenFiles.Select(0, 0)
@@ -584,8 +585,8 @@ Module Module3
 
     Function OpenData32() As Integer
 
-        If File.Exists("C:\Copywriter_data\Electronic\" & Electronics.ListFind.Text) = True Then
-            Dim Chetch As New StreamReader("C:\Copywriter_data\Electronic\" & Electronics.ListFind.Text)
+        If File.Exists("C:\Copywriter_data\electronic\" & Electronics.ListFind.Text) = True Then
+            Dim Chetch As New StreamReader("C:\Copywriter_data\electronic\" & Electronics.ListFind.Text)
             Electronics.txtOpenFiles.Text = Chetch.ReadToEnd()
             Chetch.Close()
             Electronics.txtOpenFiles.Select(0, 0)
@@ -926,8 +927,9 @@ Module Module3
             NameFiles4 = "electronic-" & symbolchr & ".dat"
         End If
 
-        ' CheckBox1 gives 1 and CheckBox2 gives 2. If both are checked, 2 wins because it is
-        ' tested last.
+        ' CheckBox1 gives 1 and CheckBox2 gives 2, neither gives 0. If both are checked, 2 wins
+        ' because it is tested last.
+        PowerSupp = 0
         If Electronics.CheckBox1.Checked = True Then
             PowerSupp = 1
         End If
@@ -991,6 +993,10 @@ Module Module3
         Shtamp15.WriteLine(savedata4)
         Shtamp15.Close()
         GetDatFiles3()
+        ' The saved file is now the open record, so a following save or edit rewrites it and
+        ' keeps its creation stamp.
+        NameFiles5 = NameFiles4
+        Electronics.ToolStripStatusLabel4.Text = CreateDate3
         NameopenedF3 = True
 
     End Function
@@ -1022,7 +1028,7 @@ Module Module3
         Dim file As FileInfo
 
         For Each file In listfil
-            AddDescr.ComboBox1.Items.Add(file)
+            AddDescr.ComboBox1.Items.Add(file.Name)
         Next
 
     End Function

@@ -32,6 +32,11 @@ Friend Module Helpers
         For Each p As PropertyInfo In Forms.GetType().GetProperties()
             If GetType(Form).IsAssignableFrom(p.PropertyType) Then p.SetValue(Forms, Nothing)
         Next
+        ' Dropping a form does not close it, so the flags its closing clears are reset here.
+        BooksOpen = False
+        ElectronicOpen = False
+        FormsOpen = False
+        FormsOpen2 = False
         Seen.Clear()
         Steps.Clear()
         Watcher.Start()
