@@ -102,13 +102,12 @@ Public Class FormEditCategories
         ListCatCode1.SelectedIndex = ListBox1.SelectedIndex '  ls1 - 2
         '
         If ListBox1.SelectedIndex > 0 Then
-            ' Moving up inserts a copy one place above. The original then sits one place lower,
-            ' and SelectedIndex still points at it, so that entry is the one removed. Example:
-            ' A,B,C with C selected: insert at 1 gives A,C,B,C, remove at 3 gives A,C,B, then
-            ' select 1.
+            ' Moving up inserts a copy one place above. The original then sits two places below
+            ' the copy, and that entry is the one removed. Example: A,B,C with C selected: insert
+            ' at 1 gives A,C,B,C, remove at 3 gives A,C,B, then select 1.
             itemname = ListBox1.SelectedIndex - 1
             ListBox1.Items.Insert(itemname, ListBox1.SelectedItem)
-            ListBox1.Items.RemoveAt(ListBox1.SelectedIndex)
+            ListBox1.Items.RemoveAt(itemname + 2)
             ListBox1.SelectedIndex = itemname
         End If
         ' ----------------  swich code names 
@@ -118,7 +117,7 @@ Public Class FormEditCategories
             ' while their counts match.
             itemname = ListCatCode1.SelectedIndex - 1
             ListCatCode1.Items.Insert(itemname, ListCatCode1.SelectedItem)
-            ListCatCode1.Items.RemoveAt(ListCatCode1.SelectedIndex)
+            ListCatCode1.Items.RemoveAt(itemname + 2)
             ListCatCode1.SelectedIndex = itemname
         End If
     End Sub
@@ -166,14 +165,14 @@ Public Class FormEditCategories
             ' skips the block.
             itemname = ListBox2.SelectedIndex - 1
             ListBox2.Items.Insert(itemname, ListBox2.SelectedItem)
-            ListBox2.Items.RemoveAt(ListBox2.SelectedIndex)
+            ListBox2.Items.RemoveAt(itemname + 2)
             ListBox2.SelectedIndex = itemname
         End If
         ' ----------------  swich code names 
         If ListCatCode2.SelectedIndex > 0 Then
             itemname = ListCatCode2.SelectedIndex - 1
             ListCatCode2.Items.Insert(itemname, ListCatCode2.SelectedItem)
-            ListCatCode2.Items.RemoveAt(ListCatCode2.SelectedIndex)
+            ListCatCode2.Items.RemoveAt(itemname + 2)
             ListCatCode2.SelectedIndex = itemname
         End If
     End Sub
@@ -188,14 +187,14 @@ Public Class FormEditCategories
         If ListBox3.SelectedIndex > 0 Then
             itemname = ListBox3.SelectedIndex - 1
             ListBox3.Items.Insert(itemname, ListBox3.SelectedItem)
-            ListBox3.Items.RemoveAt(ListBox3.SelectedIndex)
+            ListBox3.Items.RemoveAt(itemname + 2)
             ListBox3.SelectedIndex = itemname
         End If
         ' ----------------  swich code names 
         If ListCatCode3.SelectedIndex > 0 Then
             itemname = ListCatCode3.SelectedIndex - 1
             ListCatCode3.Items.Insert(itemname, ListCatCode3.SelectedItem)
-            ListCatCode3.Items.RemoveAt(ListCatCode3.SelectedIndex)
+            ListCatCode3.Items.RemoveAt(itemname + 2)
             ListCatCode3.SelectedIndex = itemname
         End If
     End Sub
@@ -209,14 +208,14 @@ Public Class FormEditCategories
         If ListBox4.SelectedIndex > 0 Then
             itemname = ListBox4.SelectedIndex - 1
             ListBox4.Items.Insert(itemname, ListBox4.SelectedItem)
-            ListBox4.Items.RemoveAt(ListBox4.SelectedIndex)
+            ListBox4.Items.RemoveAt(itemname + 2)
             ListBox4.SelectedIndex = itemname
         End If
         ' ----------------  swich code names 
         If ListCatCode4.SelectedIndex > 0 Then
             itemname = ListCatCode4.SelectedIndex - 1
             ListCatCode4.Items.Insert(itemname, ListCatCode4.SelectedItem)
-            ListCatCode4.Items.RemoveAt(ListCatCode4.SelectedIndex)
+            ListCatCode4.Items.RemoveAt(itemname + 2)
             ListCatCode4.SelectedIndex = itemname
         End If
     End Sub

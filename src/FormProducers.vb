@@ -15,14 +15,14 @@ Public Class FormProducers
             ' The insert pushes the original from d to d+1; it is then removed, leaving the copy
             ' at d-1.
             ListProducer.Items.Insert(d - 1, ListProducer.SelectedItem)
-            ListProducer.Items.RemoveAt(ListProducer.SelectedIndex)
+            ListProducer.Items.RemoveAt(d + 1)
             ListProducer.SelectedIndex = d - 1
         End If
         If ListProdCode.SelectedIndex > 0 Then
             Dim d As Integer
             d = ListProdCode.SelectedIndex
             ListProdCode.Items.Insert(d - 1, ListProdCode.SelectedItem)
-            ListProdCode.Items.RemoveAt(ListProdCode.SelectedIndex)
+            ListProdCode.Items.RemoveAt(d + 1)
             ListProdCode.SelectedIndex = d - 1
         End If
     End Sub

@@ -103,7 +103,7 @@ Public Class CategoriesTests
         Assert.Equal("", Cats.txtCatItems4.Text)
     End Sub
 
-    <Fact(Skip:="Mono 6.8: ListBox.Items.Insert above the selected row does not shift SelectedIndex, so btnUpp1 removes the wrong row")>
+    <Fact>
     Public Sub MovingUpAndDownKeepsNamesAndCodesPairedOnDisk()
         Cats.Show()
         Add(Cats.TextBox1, Cats.btnAdd1, "A", "B", "C")
@@ -199,6 +199,7 @@ Public Class CategoriesTests
         p.ListProducer.SelectedIndex = 0
         p.btnDown.PerformClick()
         p.ListProducer.SelectedIndex = 2
+        p.btnUpp.PerformClick()
         OnModal(Click("Yes"))
         p.btnRemoveProducer.PerformClick()
         p.btnSaveP.PerformClick()
