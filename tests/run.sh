@@ -12,7 +12,7 @@ set +e
 # Mono's X11 layer has been seen to crash and hang a run now and then: a run that ends without
 # the runner's summary is ended after 5 minutes and made once more.
 for try in 1 2; do
-  MONO_IOMAP=all timeout 300 xvfb-run -a env LD_PRELOAD="$PWD/../src/bin/winpaths.so" mono "$runner" bin/Debug/net48/Copywriter.Tests.dll -parallel none -noappdomain 2>&1 | tee "$out"
+  MONO_IOMAP=all xvfb-run -a timeout -s KILL 300 env LD_PRELOAD="$PWD/../src/bin/winpaths.so" mono "$runner" bin/Debug/net48/Copywriter.Tests.dll -parallel none -noappdomain 2>&1 | tee "$out"
   rc=${PIPESTATUS[0]}
   grep -q "Total: " "$out" && break
   echo "test run $try ended without a summary (exit $rc)"
