@@ -148,9 +148,9 @@ Public Class Electronics
     Private Sub ListOpenCat2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListOpenCat2.SelectedIndexChanged
 
         ' The guard tests the top-level list, not this one, so a sub-category filter (options 10)
-        ' only applies once a main category is chosen.
+        ' only applies once a main category is chosen, and it lists only parts of that category.
         If Me.ListOpenCat1.SelectedIndex > 0 Then
-            SearchElectronic = Me.ListOpenCat2.SelectedIndex
+            SearchElectronic = Me.ListOpenCat1.SelectedIndex & "/" & Me.ListOpenCat2.SelectedIndex
             UCase(SearchElectronic)
             options = 10
             Call GetDatFiles3()
@@ -239,7 +239,7 @@ Public Class Electronics
 
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
 
-        ' Delete checks ListFind, while edit checks ListFiles.
+        ' Delete checks ListFind, while edit checks NameopenedF3, which marks an opened or saved part.
         If Not ListFind.Text = "" Then
             Call DeleteElectronics()
         Else
@@ -267,7 +267,7 @@ Public Class Electronics
 
     Private Sub btnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEdit.Click
 
-        If Not ListFiles.Text = "" Then
+        If NameopenedF3 = True Then
             NewRecord = False
             AddElement.ShowDialog()
         Else

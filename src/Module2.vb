@@ -518,8 +518,8 @@ Module Module2
 
             If filetocopy2 <> "" Then
                 If System.IO.File.Exists(filetocopy2) = True Then
-                    ' Without the overwrite flag a cover already in images is not copied again
-                    ' and not counted.
+                    ' Without the overwrite flag a cover already in images is not copied again, yet
+                    ' On Error Resume Next still runs the count line, as in MovePics3.
                     System.IO.File.Copy(filetocopy2, NewCopy2)
                     CountImage2 = CountImage2 + 1
                 End If

@@ -96,8 +96,8 @@ Module Module3
         Dim selectedopencat1 As Integer = Electronics.ListOpenCat1.SelectedIndex
 
         ' Index 0 of ListOpenCat1 is the all-categories entry, so the case is the index minus one:
-        ' Case 0 serves index 1. Index 0 gives -1, and indices past 20 match no case, so the
-        ' sub-list stays empty for them.
+        ' Case 0 serves index 1. Index 0 gives -1, and types with no list of their own (such as
+        ' 6 ВАРИСТОРИ) match no case, so the sub-list stays empty for them.
         Select Case selectedopencat1 - 1
             Case 0
                 Electronics.ListOpenCat2.Items.Add("SMD")
@@ -142,13 +142,13 @@ Module Module3
                 Electronics.ListOpenCat2.Items.Add("Триаци")
                 Electronics.ListOpenCat2.Items.Add("Трансили")
                 Electronics.ListOpenCat2.Items.Add("Ценерови диоди")
-            Case 5
+            Case 6
                 Electronics.ListOpenCat2.Items.Add("MOSFET")
                 Electronics.ListOpenCat2.Items.Add("Биполярни")
                 Electronics.ListOpenCat2.Items.Add("Трансили")
                 Electronics.ListOpenCat2.Items.Add("Цифрови")
                 Electronics.ListOpenCat2.Items.Add("Други")
-            Case 6
+            Case 7
                 Electronics.ListOpenCat2.Items.Add("Микроконтролери")
                 Electronics.ListOpenCat2.Items.Add("FLASH")
                 Electronics.ListOpenCat2.Items.Add("EPROM")
@@ -173,7 +173,7 @@ Module Module3
                 Electronics.ListOpenCat2.Items.Add("Интерфейсни")
                 Electronics.ListOpenCat2.Items.Add("Контрол и зареждане на батерии")
                 Electronics.ListOpenCat2.Items.Add("Специализирани")
-            Case 7
+            Case 8
                 Electronics.ListOpenCat2.Items.Add("Ethernet")
                 Electronics.ListOpenCat2.Items.Add("Bluetooth")
                 Electronics.ListOpenCat2.Items.Add("Wi-Fi")
@@ -184,14 +184,14 @@ Module Module3
                 Electronics.ListOpenCat2.Items.Add("VHF и UHF")
                 Electronics.ListOpenCat2.Items.Add("ZigBEE")
                 Electronics.ListOpenCat2.Items.Add("Антени")
-            Case 8
+            Case 9
                 Electronics.ListOpenCat2.Items.Add("Контактни")
                 Electronics.ListOpenCat2.Items.Add("Безконтактни")
-            Case 9
+            Case 10
                 Electronics.ListOpenCat2.Items.Add("Кварцови резонатори")
                 Electronics.ListOpenCat2.Items.Add("Керамични резонатори")
                 Electronics.ListOpenCat2.Items.Add("Кварцови осцилатори")
-            Case 10
+            Case 14
                 Electronics.ListOpenCat2.Items.Add("Температурни сензори")
                 Electronics.ListOpenCat2.Items.Add("Датчици за налягане")
                 Electronics.ListOpenCat2.Items.Add("Газови сензори")
@@ -199,10 +199,10 @@ Module Module3
                 Electronics.ListOpenCat2.Items.Add("Оптo сензори")
                 Electronics.ListOpenCat2.Items.Add("Магнитни сензори")
                 Electronics.ListOpenCat2.Items.Add("Сензори за ускорение")
-            Case 11
+            Case 17
                 Electronics.ListOpenCat2.Items.Add("Печатни платки")
                 Electronics.ListOpenCat2.Items.Add("Материали за изр. на печ. платки")
-            Case 12
+            Case 18
                 Electronics.ListOpenCat2.Items.Add("Рейки")
                 Electronics.ListOpenCat2.Items.Add("Рейки гнездови")
                 Electronics.ListOpenCat2.Items.Add("Капачки")
@@ -238,32 +238,32 @@ Module Module3
                 Electronics.ListOpenCat2.Items.Add("Съединители захранващи")
                 Electronics.ListOpenCat2.Items.Add("Държачи за батерии")
                 Electronics.ListOpenCat2.Items.Add("Кабелни накрайници")
-            Case 13
+            Case 19
                 Electronics.ListOpenCat2.Items.Add("Цокли PLCC")
                 Electronics.ListOpenCat2.Items.Add("Цангови цокли")
                 Electronics.ListOpenCat2.Items.Add("Цокли LowCost 2.54mm")
-            Case 14
+            Case 21
                 Electronics.ListOpenCat2.Items.Add("Крепежни елементи")
                 Electronics.ListOpenCat2.Items.Add("Макари за ферити")
                 Electronics.ListOpenCat2.Items.Add("Винтове, гайки, втулки")
-            Case 15
+            Case 22
                 Electronics.ListOpenCat2.Items.Add("Технологично оборудване")
-            Case 16
+            Case 23
                 Electronics.ListOpenCat2.Items.Add("Кабели")
                 Electronics.ListOpenCat2.Items.Add("Печатни кабели")
                 Electronics.ListOpenCat2.Items.Add("Лентови кабели")
                 Electronics.ListOpenCat2.Items.Add("Кабелни аксексоари")
-            Case 17
+            Case 24
                 Electronics.ListOpenCat2.Items.Add("Мрежови Трансформатори")
                 Electronics.ListOpenCat2.Items.Add("Мрежови автотрансформатори")
                 Electronics.ListOpenCat2.Items.Add("Мрежови трансформатори за печатен монтаж")
                 Electronics.ListOpenCat2.Items.Add("Мрежови тороидални трансформатори")
                 Electronics.ListOpenCat2.Items.Add("Импулсни трансформатори")
                 Electronics.ListOpenCat2.Items.Add("Трансформатори за измервателни уреди/ токови")
-            Case 18
+            Case 28
                 Electronics.ListOpenCat2.Items.Add("Захранващи адаптери")
                 Electronics.ListOpenCat2.Items.Add("Редуктори на напрежение")
-            Case 19
+            Case 29
                 Electronics.ListOpenCat2.Items.Add("Предпазители")
                 Electronics.ListOpenCat2.Items.Add("Държачи за предпазители")
 
@@ -318,13 +318,13 @@ Module Module3
                 AddElement.ComboBox2.Items.Add("Триаци")
                 AddElement.ComboBox2.Items.Add("Трансили")
                 AddElement.ComboBox2.Items.Add("Ценерови диоди")
-            Case 5
+            Case 6
                 AddElement.ComboBox2.Items.Add("MOSFET")
                 AddElement.ComboBox2.Items.Add("Биполярни")
                 AddElement.ComboBox2.Items.Add("Трансили")
                 AddElement.ComboBox2.Items.Add("Цифрови")
                 AddElement.ComboBox2.Items.Add("Други")
-            Case 6
+            Case 7
                 AddElement.ComboBox2.Items.Add("Микроконтролери")
                 AddElement.ComboBox2.Items.Add("FLASH")
                 AddElement.ComboBox2.Items.Add("EPROM")
@@ -349,7 +349,7 @@ Module Module3
                 AddElement.ComboBox2.Items.Add("Интерфейсни")
                 AddElement.ComboBox2.Items.Add("Контрол и зареждане на батерии")
                 AddElement.ComboBox2.Items.Add("Специализирани")
-            Case 7
+            Case 8
                 AddElement.ComboBox2.Items.Add("Ethernet")
                 AddElement.ComboBox2.Items.Add("Bluetooth")
                 AddElement.ComboBox2.Items.Add("Wi-Fi")
@@ -360,14 +360,14 @@ Module Module3
                 AddElement.ComboBox2.Items.Add("VHF и UHF")
                 AddElement.ComboBox2.Items.Add("ZigBEE")
                 AddElement.ComboBox2.Items.Add("Антени")
-            Case 8
+            Case 9
                 AddElement.ComboBox2.Items.Add("Контактни")
                 AddElement.ComboBox2.Items.Add("Безконтактни")
-            Case 9
+            Case 10
                 AddElement.ComboBox2.Items.Add("Кварцови резонатори")
                 AddElement.ComboBox2.Items.Add("Керамични резонатори")
                 AddElement.ComboBox2.Items.Add("Кварцови осцилатори")
-            Case 10
+            Case 14
                 AddElement.ComboBox2.Items.Add("Температурни сензори")
                 AddElement.ComboBox2.Items.Add("Датчици за налягане")
                 AddElement.ComboBox2.Items.Add("Газови сензори")
@@ -375,10 +375,10 @@ Module Module3
                 AddElement.ComboBox2.Items.Add("Оптo сензори")
                 AddElement.ComboBox2.Items.Add("Магнитни сензори")
                 AddElement.ComboBox2.Items.Add("Сензори за ускорение")
-            Case 11
+            Case 17
                 AddElement.ComboBox2.Items.Add("Печатни платки")
                 AddElement.ComboBox2.Items.Add("Материали за изр. на печ. платки")
-            Case 12
+            Case 18
                 AddElement.ComboBox2.Items.Add("Рейки")
                 AddElement.ComboBox2.Items.Add("Рейки гнездови")
                 AddElement.ComboBox2.Items.Add("Капачки")
@@ -414,32 +414,32 @@ Module Module3
                 AddElement.ComboBox2.Items.Add("Съединители захранващи")
                 AddElement.ComboBox2.Items.Add("Държачи за батерии")
                 AddElement.ComboBox2.Items.Add("Кабелни накрайници")
-            Case 13
+            Case 19
                 AddElement.ComboBox2.Items.Add("Цокли PLCC")
                 AddElement.ComboBox2.Items.Add("Цангови цокли")
                 AddElement.ComboBox2.Items.Add("Цокли LowCost 2.54mm")
-            Case 14
+            Case 21
                 AddElement.ComboBox2.Items.Add("Крепежни елементи")
                 AddElement.ComboBox2.Items.Add("Макари за ферити")
                 AddElement.ComboBox2.Items.Add("Винтове, гайки, втулки")
-            Case 15
+            Case 22
                 AddElement.ComboBox2.Items.Add("Технологично оборудване")
-            Case 16
+            Case 23
                 AddElement.ComboBox2.Items.Add("Кабели")
                 AddElement.ComboBox2.Items.Add("Печатни кабели")
                 AddElement.ComboBox2.Items.Add("Лентови кабели")
                 AddElement.ComboBox2.Items.Add("Кабелни аксексоари")
-            Case 17
+            Case 24
                 AddElement.ComboBox2.Items.Add("Мрежови Трансформатори")
                 AddElement.ComboBox2.Items.Add("Мрежови автотрансформатори")
                 AddElement.ComboBox2.Items.Add("Мрежови трансформатори за печатен монтаж")
                 AddElement.ComboBox2.Items.Add("Мрежови тороидални трансформатори")
                 AddElement.ComboBox2.Items.Add("Импулсни трансформатори")
                 AddElement.ComboBox2.Items.Add("Трансформатори за измервателни уреди/ токови")
-            Case 18
+            Case 28
                 AddElement.ComboBox2.Items.Add("Захранващи адаптери")
                 AddElement.ComboBox2.Items.Add("Редуктори на напрежение")
-            Case 19
+            Case 29
                 AddElement.ComboBox2.Items.Add("Предпазители")
                 AddElement.ComboBox2.Items.Add("Държачи за предпазители")
 
@@ -457,6 +457,10 @@ Module Module3
         Electronics.DataGridView1.Columns(4).Name = "Партида"
         Electronics.DataGridView1.Columns(5).Name = "Наличност (брой)"
         Electronics.DataGridView1.Columns(6).Name = "Цена"
+        ' Grid row i is ListFind item i, so a header click must not sort the rows.
+        For Each column As DataGridViewColumn In Electronics.DataGridView1.Columns
+            column.SortMode = DataGridViewColumnSortMode.NotSortable
+        Next
 
     End Function
 
@@ -495,8 +499,9 @@ Module Module3
             ' ListBox1 and ListFind get one entry per file, in ListFiles order, so index i in each
             ' refers to the same record. SearchInEl and LoadByCat rely on this when they select
             ' ListFiles with a ListBox1 index. options picks which record line is searched; at its
-            ' default of 0 that is the part name.
-            Electronics.ListBox1.Items.Add(Electronics.txtOpenFiles.Lines(options))
+            ' default of 0 that is the part name. The sub-type filter (options 10) is matched
+            ' together with the main type, line 9, as "type/sub type".
+            Electronics.ListBox1.Items.Add(If(options = 10, Electronics.txtOpenFiles.Lines(9) & "/", "") & Electronics.txtOpenFiles.Lines(options))
             Electronics.ListName.Items.Add(Electronics.txtOpenFiles.Lines(0))
             Electronics.ListFind.Items.Add(Electronics.ListFiles.Text)
             ' Every record needs at least seven lines. ShowAll3 has no handler, so reading past
@@ -602,8 +607,8 @@ Module Module3
         On Error Resume Next
 
         ' The grid row index selects the file in ListFind, so grid rows and ListFind must stay in
-        ' the same order. GetDatFiles3 and ShowAll32 add them together. Sorting or reordering the
-        ' grid would open a different file.
+        ' the same order. GetDatFiles3 and ShowAll32 add them together, and SetGridViewer makes the
+        ' columns not sortable.
         Electronics.ListFind.SelectedIndex = Electronics.DataGridView1.CurrentCell.RowIndex
 
         NameFiles5 = ""
@@ -702,7 +707,8 @@ Module Module3
         For i As Integer = 0 To Electronics.ListBox1.Items.Count - 1
 
             Dim getLine As String = Electronics.ListBox1.Items(i)
-            If InStr(getLine.ToLower, SearchElectronic.ToLower) Then
+            ' A type index (options 9 and 10) is a whole record line, so 1 does not match 10.
+            If If(options < 9, InStr(getLine.ToLower, SearchElectronic.ToLower) > 0, getLine = SearchElectronic) Then
                 Electronics.ListFiles.SelectedIndex = i
                 Electronics.ListName.SelectedIndex = i
                 Electronics.ListFind.Items.Add(Electronics.ListFiles.Text)
@@ -726,7 +732,8 @@ Module Module3
         For i As Integer = 0 To Electronics.ListBox1.Items.Count - 1
 
             Dim getLine As String = Electronics.ListBox1.Items(i)
-            If InStr(getLine.ToLower, SearchElectronic.ToLower) Then
+            ' A type index (options 9 and 10) is a whole record line, so 1 does not match 10.
+            If If(options < 9, InStr(getLine.ToLower, SearchElectronic.ToLower) > 0, getLine = SearchElectronic) Then
                 Electronics.ListFiles.SelectedIndex = i
                 Electronics.ListName.SelectedIndex = i
                 Electronics.ListFind.Items.Add(Electronics.ListFiles.Text)

@@ -206,4 +206,72 @@ Public Class ElectronicsTests
         Assert.Equal("Всичко електронни компоненти : 1", el.ToolStripStatusLabel1.Text)
     End Sub
 
+    <Fact>
+    Public Sub EachMainTypeOffersItsOwnSubTypesInTheFilterAndTheNewPartDialog()
+        Dim offered As New List(Of String)
+        Dim el = Forms.Electronics
+        el.Show()
+        Dim types As Integer() = {6, 7, 30}
+        For Each type In types
+            el.ListOpenCat1.SelectedIndex = type
+            offered.Add(String.Join("/", el.ListOpenCat2.Items.Cast(Of String).Take(3)))
+        Next
+        OnModal(Sub(f)
+                    For Each type In types
+                        Forms.AddElement.ComboBox1.SelectedIndex = type
+                        offered.Add(String.Join("/", Forms.AddElement.ComboBox2.Items.Cast(Of String).Take(3)))
+                    Next
+                    f.Close()
+                End Sub)
+        el.btnNew.PerformClick()
+
+        Dim expected As String() = {"", "MOSFET/Биполярни/Трансили", "Предпазители/Държачи за предпазители"}
+        Assert.Equal(expected.Concat(expected), offered)
+    End Sub
+
+    <Fact>
+    Public Sub TypeFiltersMatchTheWholeIndexAndTheSubTypeWithinTheMainType()
+        Part("electronic-a.dat", "R1", "TI", 1, 0)
+        Part("electronic-b.dat", "R2", "TI", 1, 1)
+        Part("electronic-c.dat", "K1", "TI", 10, 0)
+        Part("electronic-d.dat", "T1", "TI", 7, 0)
+        Dim el = Forms.Electronics
+        el.Show()
+        el.ListOpenCat1.SelectedIndex = 1
+        Assert.Equal({"R1", "R2"}, Names().OrderBy(Function(n) n))
+        el.ListOpenCat2.SelectedIndex = 0
+        Assert.Equal({"R1"}, Names())
+    End Sub
+
+    <Fact>
+    Public Sub AfterAHeaderClickTheClickedPartIsTheOneOpenedAndDeleted()
+        Part("electronic-a.dat", "R1", "TI", 1, 0)
+        Part("electronic-b.dat", "C1", "TI", 2, 3)
+        Dim el = Forms.Electronics
+        el.Show()
+        ' Two header clicks sort up and then down, so one of them would move C1 to another row.
+        Dim header As New DataGridViewCellMouseEventArgs(0, -1, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
+        For Each clicks In {1, 2}
+            GetType(DataGridView).GetMethod("OnColumnHeaderMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(el.DataGridView1, {header})
+            ClickRow("C1")
+            Assert.Equal("electronic-b.dat", NameFiles5)
+        Next
+        OnModal(Click("Yes"))
+        el.btnDelete.PerformClick()
+
+        Assert.False(IO.File.Exists(DataFile("C:\Copywriter_data\electronic\electronic-b.dat")))
+        Assert.Equal({"R1"}, Names())
+    End Sub
+
+    <Fact>
+    Public Sub EditWithNoPartOpenOnlyTellsSo()
+        Part("electronic-a.dat", "R1", "TI", 1, 0)
+        Dim el = Forms.Electronics
+        el.Show()
+        el.btnEdit.PerformClick()
+
+        Assert.Equal({"Няма избран компонент за редактиране!"}, Seen)
+        Assert.Single(Directory.GetFiles(DataFile("C:\Copywriter_data\electronic")))
+    End Sub
+
 End Class
