@@ -310,7 +310,7 @@ Public Class FormEditCategories
                         My.Computer.FileSystem.DeleteFile("C:\Copywriter_data\categories\" & ListCatCode3.Text & ".dat")
                     End If
                     ListCatCode3.Items.Remove(ListCatCode3.SelectedItem)
-                    ListBox3.Items.Remove(ListBox3.SelectedItem)
+                    ListBox3.Items.RemoveAt(ListBox3.SelectedIndex)
                     ' Level four belonged to the removed level-three entry, so it is cleared.
                     ListBox4.Items.Clear() ' to clear subcategory
                     ListCatCode4.Items.Clear() '
@@ -331,11 +331,15 @@ Public Class FormEditCategories
                         My.Computer.FileSystem.DeleteFile("C:\Copywriter_data\categories\" & ListCatCode2.Text & ".dat")
                     End If
                     ListCatCode2.Items.Remove(ListCatCode2.SelectedItem)
-                    ListBox2.Items.Remove(ListBox2.SelectedItem)
-                    ' Level three belonged to the removed level-two entry, so it is cleared.
+                    ListBox2.Items.RemoveAt(ListBox2.SelectedIndex)
+                    ' Levels three and four belonged to the removed level-two entry, so they are
+                    ' cleared.
                     ListBox3.Items.Clear() ' to clear subcategory
                     ListCatCode3.Items.Clear() '
                     txtCatItems3.Text = "" ' empty items
+                    ListBox4.Items.Clear()
+                    ListCatCode4.Items.Clear()
+                    txtCatItems4.Text = ""
                 Case MsgBoxResult.No
             End Select
         End If
@@ -360,12 +364,18 @@ Public Class FormEditCategories
                     ' The code is removed while its selection is still synced, and the name is
                     ' removed right after, so the two lists keep the same length.
                     ListCatCode1.Items.Remove(ListCatCode1.SelectedItem)
-                    ListBox1.Items.Remove(ListBox1.SelectedItem)
-                    ' The next level showed children of the removed entry, so it is emptied along
-                    ' with its codes and item text.
+                    ListBox1.Items.RemoveAt(ListBox1.SelectedIndex)
+                    ' The deeper levels showed descendants of the removed entry, so they are
+                    ' emptied along with their codes and item text.
                     ListBox2.Items.Clear() ' to clear subcategory
                     ListCatCode2.Items.Clear() '
                     txtCatItems2.Text = "" ' empty items
+                    ListBox3.Items.Clear()
+                    ListCatCode3.Items.Clear()
+                    txtCatItems3.Text = ""
+                    ListBox4.Items.Clear()
+                    ListCatCode4.Items.Clear()
+                    txtCatItems4.Text = ""
                 Case MsgBoxResult.No
             End Select
         End If
@@ -381,7 +391,7 @@ Public Class FormEditCategories
                     ' removed.
                     ListCatCode4.SelectedIndex = ListBox4.SelectedIndex
                     ListCatCode4.Items.Remove(ListCatCode4.SelectedItem)
-                    ListBox4.Items.Remove(ListBox4.SelectedItem)
+                    ListBox4.Items.RemoveAt(ListBox4.SelectedIndex)
                 Case MsgBoxResult.No
             End Select
         End If

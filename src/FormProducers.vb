@@ -69,7 +69,7 @@ Public Class FormProducers
                     ' Selects the matching code row so both halves of the pair are removed.
                     ListProdCode.SelectedIndex = ListProducer.SelectedIndex
                     ListProdCode.Items.Remove(ListProdCode.SelectedItem)
-                    ListProducer.Items.Remove(ListProducer.SelectedItem)
+                    ListProducer.Items.RemoveAt(ListProducer.SelectedIndex)
                 Case vbNo
             End Select
         End If

@@ -386,8 +386,12 @@ Module Module2
             If System.IO.File.Exists(FormBooks.txtPicCover.Text) = True Then
                 Dim streamifile As New System.IO.FileStream(FormBooks.txtPicCover.Text, IO.FileMode.Open)
                 Dim Image2 As Image
-                Image2 = System.Drawing.Image.FromStream(streamifile)
-                streamifile.Close()
+                ' A file that is not an image raises in FromStream; the stream is closed all the same.
+                Try
+                    Image2 = System.Drawing.Image.FromStream(streamifile)
+                Finally
+                    streamifile.Close()
+                End Try
                 FormBooks.PictureBox1.Image = Image2
             Else
                 FormBooks.lblNoFile.Visible = True

@@ -470,6 +470,7 @@ Module Module3
         Electronics.ListFiles.Items.Clear()
         Electronics.ListFind.Items.Clear()
         Electronics.ListBox1.Items.Clear()
+        Electronics.ListName.Items.Clear()
         Dim jolkkast As New DirectoryInfo("C:\Copywriter_data\electronic\")
         ' GetFiles with only a pattern looks at the top folder alone, so the .dat templates in the
         ' library subfolder never appear as parts.
@@ -763,8 +764,12 @@ Module Module3
                 ' has no handler, so that error goes to the caller.
                 Dim streamifile As New System.IO.FileStream(Electronics.txtPicCover.Text, IO.FileMode.Open)
                 Dim Image2 As Image
-                Image2 = System.Drawing.Image.FromStream(streamifile)
-                streamifile.Close()
+                ' A file that is not an image raises in FromStream; the stream is closed all the same.
+                Try
+                    Image2 = System.Drawing.Image.FromStream(streamifile)
+                Finally
+                    streamifile.Close()
+                End Try
                 Electronics.PictureBox1.Image = Image2
             Else
                 Electronics.lblNoFile.Visible = True

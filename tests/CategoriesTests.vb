@@ -163,6 +163,29 @@ Public Class CategoriesTests
     End Sub
 
     <Fact>
+    Public Sub RemovingTheLaterOfTwoEqualNamesRemovesTheSelectedRowOnEachLevelAndForProducers()
+        Cats.Show()
+        Forms.FormProducers.Show()
+        Dim p = Forms.FormProducers
+        For Each level In {New Object() {Cats.TextBox4, Cats.btnAdd4, Cats.ListBox4, Cats.ListCatCode4, Cats.btnRemove4},
+                           New Object() {Cats.TextBox3, Cats.btnAdd3, Cats.ListBox3, Cats.ListCatCode3, Cats.btnRemove3},
+                           New Object() {Cats.TextBox2, Cats.btnAdd2, Cats.ListBox2, Cats.ListCatCode2, Cats.btnRemove2},
+                           New Object() {Cats.TextBox1, Cats.btnAdd1, Cats.ListBox1, Cats.ListCatCode1, Cats.btnRemove1},
+                           New Object() {p.TextBox1, p.btnAddProducer, p.ListProducer, p.ListProdCode, p.btnRemoveProducer}}
+            Dim names As ListBox = level(2), codes As ListBox = level(3)
+            Add(level(0), level(1), "A", "A", "B")
+            Dim code = Items(codes)
+            names.SelectedIndex = 1
+            OnModal(Click("Yes"))
+            CType(level(4), Button).PerformClick()
+
+            Assert.Equal({"A", code(0), "B", code(2)}, Pairs(names, codes))
+            ' The selected row itself is gone, so no other entry is left selected for a next removal.
+            Assert.Equal(-1, names.SelectedIndex)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub ASubLevelWhoseParentIsNotListedIsNotSaved()
         Cats.Show()
         Add(Cats.TextBox1, Cats.btnAdd1, "А")
