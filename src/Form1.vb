@@ -21,7 +21,7 @@ Public Class Form1
     End Sub
 
     Private Sub MnuCategoriesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuCategoriesToolStripMenuItem.Click
-        If FormsOpen = True Then
+        If CategoriesOpen = True Then
             FormEditCategories.Activate()
         Else
             FormEditCategories.Show()
@@ -29,7 +29,7 @@ Public Class Form1
     End Sub
 
     Private Sub MnuProducersToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuProducersToolStripMenuItem.Click
-        If FormsOpen2 = True Then
+        If ProducersOpen = True Then
             FormProducers.Activate()
         Else
             FormProducers.Show()

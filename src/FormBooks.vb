@@ -28,7 +28,7 @@ Public Class FormBooks
     Private Sub FormBooks_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         GetDatFiles2()
-        GetAllGategories2()
+        GetAllCategories2()
         NameopenedF2 = False
         BooksOpen = True
 
@@ -104,7 +104,7 @@ Public Class FormBooks
         AviableNo.Checked = False
 
         GetDatFiles2()
-        GetAllGategories2()
+        GetAllCategories2()
 
         ' Levels 2 to 4 and their hidden twins are emptied together so that their indexes stay
         ' aligned and no subcategories of an earlier choice remain.
@@ -147,7 +147,7 @@ Public Class FormBooks
         NameopenedF2 = False
 
         GetDatFiles2()
-        GetAllGategories2()
+        GetAllCategories2()
 
         ListOpenCat2.Items.Clear()
         ListCategory2.Items.Clear()

@@ -69,12 +69,12 @@ Public Class FormEditCategories
                                       ByVal e As FormClosedEventArgs) _
                                       Handles MyBase.FormClosed
         ' The flag is cleared only on close and set only on load.
-        FormsOpen = False ' get control on this form
+        CategoriesOpen = False ' get control on this form
     End Sub
 
     Private Sub FormEditCategories_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         ' The flag is set before the first level is loaded.
-        FormsOpen = True ' get control on this form
+        CategoriesOpen = True ' get control on this form
         '
         GetDataListOne() ' reload data
     End Sub
@@ -97,7 +97,7 @@ Public Class FormEditCategories
         ' Any error skips to the next statement, so the second block still runs if the first
         ' fails.
         On Error Resume Next
-        Dim itemname As Integer
+        Dim insertAt As Integer
         ' ---------------------------- Swich name places
         ListCatCode1.SelectedIndex = ListBox1.SelectedIndex '  ls1 - 2
         '
@@ -105,26 +105,26 @@ Public Class FormEditCategories
             ' Moving up inserts a copy one place above. The original then sits two places below
             ' the copy, and that entry is the one removed. Example: A,B,C with C selected: insert
             ' at 1 gives A,C,B,C, remove at 3 gives A,C,B, then select 1.
-            itemname = ListBox1.SelectedIndex - 1
-            ListBox1.Items.Insert(itemname, ListBox1.SelectedItem)
-            ListBox1.Items.RemoveAt(itemname + 2)
-            ListBox1.SelectedIndex = itemname
+            insertAt = ListBox1.SelectedIndex - 1
+            ListBox1.Items.Insert(insertAt, ListBox1.SelectedItem)
+            ListBox1.Items.RemoveAt(insertAt + 2)
+            ListBox1.SelectedIndex = insertAt
         End If
         ' ----------------  swich code names 
         If ListCatCode1.SelectedIndex > 0 Then
             ' The code list keeps its own selection, which was set from ListBox1 before the move.
             ' The same rule applied here moves the matching code, so both lists stay aligned only
             ' while their counts match.
-            itemname = ListCatCode1.SelectedIndex - 1
-            ListCatCode1.Items.Insert(itemname, ListCatCode1.SelectedItem)
-            ListCatCode1.Items.RemoveAt(itemname + 2)
-            ListCatCode1.SelectedIndex = itemname
+            insertAt = ListCatCode1.SelectedIndex - 1
+            ListCatCode1.Items.Insert(insertAt, ListCatCode1.SelectedItem)
+            ListCatCode1.Items.RemoveAt(insertAt + 2)
+            ListCatCode1.SelectedIndex = insertAt
         End If
     End Sub
 
     Private Sub btnDown1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDown1.Click
         On Error Resume Next
-        Dim itemname As Integer
+        Dim insertAt As Integer
         ' ---------------------------- Swich name places
         ListCatCode1.SelectedIndex = ListBox1.SelectedIndex '  ls1 - 2
         '
@@ -132,17 +132,17 @@ Public Class FormEditCategories
             ' Moving down inserts a copy two places ahead, then removes the original, which still
             ' sits at SelectedIndex. Example: A,B,C with A selected: insert at 2 gives A,B,A,C,
             ' remove at 0 gives B,A,C, then select 1.
-            itemname = ListBox1.SelectedIndex + 2
-            ListBox1.Items.Insert(itemname, ListBox1.SelectedItem)
+            insertAt = ListBox1.SelectedIndex + 2
+            ListBox1.Items.Insert(insertAt, ListBox1.SelectedItem)
             ListBox1.Items.RemoveAt(ListBox1.SelectedIndex)
-            ListBox1.SelectedIndex = itemname - 1
+            ListBox1.SelectedIndex = insertAt - 1
         End If
         ' ----------------  swich code names 
         If ListCatCode1.SelectedIndex < ListCatCode1.Items.Count - 1 Then
-            itemname = ListCatCode1.SelectedIndex + 2
-            ListCatCode1.Items.Insert(itemname, ListCatCode1.SelectedItem)
+            insertAt = ListCatCode1.SelectedIndex + 2
+            ListCatCode1.Items.Insert(insertAt, ListCatCode1.SelectedItem)
             ListCatCode1.Items.RemoveAt(ListCatCode1.SelectedIndex)
-            ListCatCode1.SelectedIndex = itemname - 1
+            ListCatCode1.SelectedIndex = insertAt - 1
         End If
     End Sub
 
@@ -156,133 +156,133 @@ Public Class FormEditCategories
 
     Private Sub btnUpp2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpp2.Click
         On Error Resume Next
-        Dim itemname As Integer
+        Dim insertAt As Integer
         ' ---------------------------- Swich name places
         ListCatCode2.SelectedIndex = ListBox2.SelectedIndex '  ls1 - 2
         '
         If ListBox2.SelectedIndex > 0 Then
             ' The same move as in btnUpp1_Click. A SelectedIndex of 0 or -1 (nothing selected)
             ' skips the block.
-            itemname = ListBox2.SelectedIndex - 1
-            ListBox2.Items.Insert(itemname, ListBox2.SelectedItem)
-            ListBox2.Items.RemoveAt(itemname + 2)
-            ListBox2.SelectedIndex = itemname
+            insertAt = ListBox2.SelectedIndex - 1
+            ListBox2.Items.Insert(insertAt, ListBox2.SelectedItem)
+            ListBox2.Items.RemoveAt(insertAt + 2)
+            ListBox2.SelectedIndex = insertAt
         End If
         ' ----------------  swich code names 
         If ListCatCode2.SelectedIndex > 0 Then
-            itemname = ListCatCode2.SelectedIndex - 1
-            ListCatCode2.Items.Insert(itemname, ListCatCode2.SelectedItem)
-            ListCatCode2.Items.RemoveAt(itemname + 2)
-            ListCatCode2.SelectedIndex = itemname
+            insertAt = ListCatCode2.SelectedIndex - 1
+            ListCatCode2.Items.Insert(insertAt, ListCatCode2.SelectedItem)
+            ListCatCode2.Items.RemoveAt(insertAt + 2)
+            ListCatCode2.SelectedIndex = insertAt
         End If
     End Sub
 
    
     Private Sub btnUpp3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpp3.Click
         On Error Resume Next
-        Dim itemname As Integer
+        Dim insertAt As Integer
         ' ---------------------------- Swich name places
         ListCatCode3.SelectedIndex = ListBox3.SelectedIndex '  ls1 - 2
         '
         If ListBox3.SelectedIndex > 0 Then
-            itemname = ListBox3.SelectedIndex - 1
-            ListBox3.Items.Insert(itemname, ListBox3.SelectedItem)
-            ListBox3.Items.RemoveAt(itemname + 2)
-            ListBox3.SelectedIndex = itemname
+            insertAt = ListBox3.SelectedIndex - 1
+            ListBox3.Items.Insert(insertAt, ListBox3.SelectedItem)
+            ListBox3.Items.RemoveAt(insertAt + 2)
+            ListBox3.SelectedIndex = insertAt
         End If
         ' ----------------  swich code names 
         If ListCatCode3.SelectedIndex > 0 Then
-            itemname = ListCatCode3.SelectedIndex - 1
-            ListCatCode3.Items.Insert(itemname, ListCatCode3.SelectedItem)
-            ListCatCode3.Items.RemoveAt(itemname + 2)
-            ListCatCode3.SelectedIndex = itemname
+            insertAt = ListCatCode3.SelectedIndex - 1
+            ListCatCode3.Items.Insert(insertAt, ListCatCode3.SelectedItem)
+            ListCatCode3.Items.RemoveAt(insertAt + 2)
+            ListCatCode3.SelectedIndex = insertAt
         End If
     End Sub
 
     Private Sub btnUpp4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpp4.Click
         On Error Resume Next
-        Dim itemname As Integer
+        Dim insertAt As Integer
         ' ---------------------------- Swich name places
         ListCatCode4.SelectedIndex = ListBox4.SelectedIndex '  ls1 - 2
         '
         If ListBox4.SelectedIndex > 0 Then
-            itemname = ListBox4.SelectedIndex - 1
-            ListBox4.Items.Insert(itemname, ListBox4.SelectedItem)
-            ListBox4.Items.RemoveAt(itemname + 2)
-            ListBox4.SelectedIndex = itemname
+            insertAt = ListBox4.SelectedIndex - 1
+            ListBox4.Items.Insert(insertAt, ListBox4.SelectedItem)
+            ListBox4.Items.RemoveAt(insertAt + 2)
+            ListBox4.SelectedIndex = insertAt
         End If
         ' ----------------  swich code names 
         If ListCatCode4.SelectedIndex > 0 Then
-            itemname = ListCatCode4.SelectedIndex - 1
-            ListCatCode4.Items.Insert(itemname, ListCatCode4.SelectedItem)
-            ListCatCode4.Items.RemoveAt(itemname + 2)
-            ListCatCode4.SelectedIndex = itemname
+            insertAt = ListCatCode4.SelectedIndex - 1
+            ListCatCode4.Items.Insert(insertAt, ListCatCode4.SelectedItem)
+            ListCatCode4.Items.RemoveAt(insertAt + 2)
+            ListCatCode4.SelectedIndex = insertAt
         End If
     End Sub
 
     Private Sub btnDown2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDown2.Click
         On Error Resume Next
-        Dim itemname As Integer
+        Dim insertAt As Integer
         ' ---------------------------- Swich name places
         ListCatCode2.SelectedIndex = ListBox2.SelectedIndex '  ls1 - 2
         '
         If ListBox2.SelectedIndex < ListBox2.Items.Count - 1 Then
             ' The same two-step move as in btnDown1_Click: insert two places ahead, then remove
             ' the original.
-            itemname = ListBox2.SelectedIndex + 2
-            ListBox2.Items.Insert(itemname, ListBox2.SelectedItem)
+            insertAt = ListBox2.SelectedIndex + 2
+            ListBox2.Items.Insert(insertAt, ListBox2.SelectedItem)
             ListBox2.Items.RemoveAt(ListBox2.SelectedIndex)
-            ListBox2.SelectedIndex = itemname - 1
+            ListBox2.SelectedIndex = insertAt - 1
         End If
         ' ----------------  swich code names 
         If ListCatCode2.SelectedIndex < ListCatCode2.Items.Count - 1 Then
-            itemname = ListCatCode2.SelectedIndex + 2
-            ListCatCode2.Items.Insert(itemname, ListCatCode2.SelectedItem)
+            insertAt = ListCatCode2.SelectedIndex + 2
+            ListCatCode2.Items.Insert(insertAt, ListCatCode2.SelectedItem)
             ListCatCode2.Items.RemoveAt(ListCatCode2.SelectedIndex)
-            ListCatCode2.SelectedIndex = itemname - 1
+            ListCatCode2.SelectedIndex = insertAt - 1
         End If
     End Sub
 
   
     Private Sub btnDown3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDown3.Click
         On Error Resume Next
-        Dim itemname As Integer
+        Dim insertAt As Integer
         ' ---------------------------- Swich name places
         ListCatCode3.SelectedIndex = ListBox3.SelectedIndex '  ls1 - 2
         '
         If ListBox3.SelectedIndex < ListBox3.Items.Count - 1 Then
-            itemname = ListBox3.SelectedIndex + 2
-            ListBox3.Items.Insert(itemname, ListBox3.SelectedItem)
+            insertAt = ListBox3.SelectedIndex + 2
+            ListBox3.Items.Insert(insertAt, ListBox3.SelectedItem)
             ListBox3.Items.RemoveAt(ListBox3.SelectedIndex)
-            ListBox3.SelectedIndex = itemname - 1
+            ListBox3.SelectedIndex = insertAt - 1
         End If
         ' ----------------  swich code names 
         If ListCatCode3.SelectedIndex < ListCatCode3.Items.Count - 1 Then
-            itemname = ListCatCode3.SelectedIndex + 2
-            ListCatCode3.Items.Insert(itemname, ListCatCode3.SelectedItem)
+            insertAt = ListCatCode3.SelectedIndex + 2
+            ListCatCode3.Items.Insert(insertAt, ListCatCode3.SelectedItem)
             ListCatCode3.Items.RemoveAt(ListCatCode3.SelectedIndex)
-            ListCatCode3.SelectedIndex = itemname - 1
+            ListCatCode3.SelectedIndex = insertAt - 1
         End If
     End Sub
 
     Private Sub btnDown4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDown4.Click
         On Error Resume Next
-        Dim itemname As Integer
+        Dim insertAt As Integer
         ' ---------------------------- Swich name places
         ListCatCode4.SelectedIndex = ListBox4.SelectedIndex '  ls1 - 2
         '
         If ListBox4.SelectedIndex < ListBox4.Items.Count - 1 Then
-            itemname = ListBox4.SelectedIndex + 2
-            ListBox4.Items.Insert(itemname, ListBox4.SelectedItem)
+            insertAt = ListBox4.SelectedIndex + 2
+            ListBox4.Items.Insert(insertAt, ListBox4.SelectedItem)
             ListBox4.Items.RemoveAt(ListBox4.SelectedIndex)
-            ListBox4.SelectedIndex = itemname - 1
+            ListBox4.SelectedIndex = insertAt - 1
         End If
         ' ----------------  swich code names 
         If ListCatCode4.SelectedIndex < ListCatCode4.Items.Count - 1 Then
-            itemname = ListCatCode4.SelectedIndex + 2
-            ListCatCode4.Items.Insert(itemname, ListCatCode4.SelectedItem)
+            insertAt = ListCatCode4.SelectedIndex + 2
+            ListCatCode4.Items.Insert(insertAt, ListCatCode4.SelectedItem)
             ListCatCode4.Items.RemoveAt(ListCatCode4.SelectedIndex)
-            ListCatCode4.SelectedIndex = itemname - 1
+            ListCatCode4.SelectedIndex = insertAt - 1
         End If
     End Sub
 

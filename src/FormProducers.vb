@@ -80,11 +80,11 @@ Public Class FormProducers
     End Sub
 
     Private Sub FormProducers_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        FormsOpen2 = False
+        ProducersOpen = False
     End Sub
 
     Private Sub FormProducers_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        FormsOpen2 = True
+        ProducersOpen = True
         OpenProducers()
     End Sub
 

@@ -11,9 +11,9 @@ Module Module1
     ''' <summary>The last code GenerateName made: 32 hex digits, valid in a file name.</summary>
     Public symbolchr As String
     ''' <summary>True while FormEditCategories is open.</summary>
-    Public FormsOpen As Boolean = False
+    Public CategoriesOpen As Boolean = False
     ''' <summary>True while FormProducers is open.</summary>
-    Public FormsOpen2 As Boolean = False
+    Public ProducersOpen As Boolean = False
     ''' <summary>The level FormRename renames, "1" to "4".</summary>
     Public RenameItem As String
     ''' <summary>

@@ -13,11 +13,11 @@ Module Module2
     Public ReadCat032 As String
     Public ReadCat042 As String
     Public path02 As String
-    Public NameFiles2 As String
-    Public NameFiles3 As String
+    Public SaveFileName2 As String
+    Public OpenedFileName2 As String
     ''' <summary>
     ''' True when the shown book was read from disk or has just been saved, so a save overwrites
-    ''' NameFiles3. False means a save creates a new file.
+    ''' OpenedFileName2. False means a save creates a new file.
     ''' </summary>
     Public NameopenedF2 As Boolean = False
     Public AviableCheck2 As String = 0
@@ -46,8 +46,8 @@ Module Module2
             options2 = 0
         End If
 
-        Dim jolkkast As New DirectoryInfo("C:\Copywriter_data\books\")
-        Dim listfil As FileInfo() = jolkkast.GetFiles("*.dat")
+        Dim folder As New DirectoryInfo("C:\Copywriter_data\books\")
+        Dim listfil As FileInfo() = folder.GetFiles("*.dat")
         Dim file As FileInfo
 
         For Each file In listfil
@@ -139,8 +139,8 @@ Module Module2
         ' BooksList and ListFind are filled together, so the same index names the same book.
         FormBooks.ListFind.SelectedIndex = FormBooks.BooksList.SelectedIndex
 
-        NameFiles3 = ""
-        NameFiles3 = FormBooks.ListFind.Text
+        OpenedFileName2 = ""
+        OpenedFileName2 = FormBooks.ListFind.Text
 
         FormBooks.txtOpenFiles.Text = ""
         If System.IO.File.Exists("C:\Copywriter_data\books\" & FormBooks.ListFind.Text) = True Then
@@ -194,7 +194,7 @@ Module Module2
         ' The categories are chosen again level by level, as a user would: each stored code is
         ' selected in its level, which then opens the next one. A code that is no longer there
         ' leaves its level and the deeper ones without a choice.
-        GetAllGategories2()
+        GetAllCategories2()
         FormBooks.ListCategory1.SelectedIndex = FormBooks.ListCategory1.Items.IndexOf(ReadCat012)
         FormBooks.ListOpenCat1.SelectedIndex = FormBooks.ListCategory1.SelectedIndex
         GetCat022()
@@ -217,12 +217,12 @@ Module Module2
 
         ' NameopenedF2 chooses between overwriting the opened file and creating a new one.
         If NameopenedF2 = True Then
-            NameFiles2 = NameFiles3
+            SaveFileName2 = OpenedFileName2
         End If
 
         If NameopenedF2 = False Then
             GenerateName()
-            NameFiles2 = "book-" & symbolchr & ".dat"
+            SaveFileName2 = "book-" & symbolchr & ".dat"
         End If
 
         ' The code chosen on each level, or empty where nothing is chosen.
@@ -273,13 +273,13 @@ Module Module2
         ' The last line has no vbCrLf because WriteLine adds the final line break.
         savedata2 = savedata2 & UpdDate2
 
-        Dim Shtamp15 As New StreamWriter("C:\Copywriter_data\books\" & NameFiles2)
+        Dim Shtamp15 As New StreamWriter("C:\Copywriter_data\books\" & SaveFileName2)
         Shtamp15.WriteLine(savedata2)
         Shtamp15.Close()
 
         ' The saved file is now the open one, so the next save overwrites it and keeps its
         ' creation stamp.
-        NameFiles3 = NameFiles2
+        OpenedFileName2 = SaveFileName2
         FormBooks.ToolStripStatusLabel4.Text = CreateDate2
         FormBooks.ToolStripStatusLabel6.Text = UpdDate2
         GetDatFiles2()
@@ -333,7 +333,7 @@ Module Module2
 
     End Function
 
-    Function GetAllGategories2() As Integer
+    Function GetAllCategories2() As Integer
 
         ReadCategories("categories.dat", FormBooks.txtCategory1, FormBooks.ListOpenCat1, FormBooks.ListCategory1)
 
@@ -384,15 +384,15 @@ Module Module2
         If FormBooks.txtPicCover.Text <> "" Then
 
             If System.IO.File.Exists(FormBooks.txtPicCover.Text) = True Then
-                Dim streamifile As New System.IO.FileStream(FormBooks.txtPicCover.Text, IO.FileMode.Open)
-                Dim Image2 As Image
+                Dim imageStream As New System.IO.FileStream(FormBooks.txtPicCover.Text, IO.FileMode.Open)
+                Dim picture As Image
                 ' A file that is not an image raises in FromStream; the stream is closed all the same.
                 Try
-                    Image2 = System.Drawing.Image.FromStream(streamifile)
+                    picture = System.Drawing.Image.FromStream(imageStream)
                 Finally
-                    streamifile.Close()
+                    imageStream.Close()
                 End Try
-                FormBooks.PictureBox1.Image = Image2
+                FormBooks.PictureBox1.Image = picture
             Else
                 FormBooks.lblNoFile.Visible = True
                 FormBooks.PictureBox1.Image = Nothing
@@ -451,10 +451,10 @@ Module Module2
                 FormBooks.ToolStripStatusLabel6.Text = "-"
 
                 GetDatFiles2()
-                GetAllGategories2()
+                GetAllCategories2()
                 ' With no level-one entry chosen now, this empties levels 2 to 4.
                 GetCat022()
-                ' False makes the next save create a new file instead of reusing NameFiles3,
+                ' False makes the next save create a new file instead of reusing OpenedFileName2,
                 ' which still names the deleted file.
                 NameopenedF2 = False
             Case vbNo

@@ -20,8 +20,8 @@ Module Module3
     Public SelectInd033 As String
     Public SelectInd043 As String
     Public path03 As String
-    Public NameFiles4 As String
-    Public NameFiles5 As String
+    Public SaveFileName3 As String
+    Public OpenedFileName3 As String
     ''' <summary>
     ''' True when the shown record was read from disk, so a save overwrites that file. False means a
     ''' save creates a new file.
@@ -471,10 +471,10 @@ Module Module3
         Electronics.ListFind.Items.Clear()
         Electronics.ListBox1.Items.Clear()
         Electronics.ListName.Items.Clear()
-        Dim jolkkast As New DirectoryInfo("C:\Copywriter_data\electronic\")
+        Dim folder As New DirectoryInfo("C:\Copywriter_data\electronic\")
         ' GetFiles with only a pattern looks at the top folder alone, so the .dat templates in the
         ' library subfolder never appear as parts.
-        Dim listfil As FileInfo() = jolkkast.GetFiles("*.dat")
+        Dim listfil As FileInfo() = folder.GetFiles("*.dat")
         Dim file As FileInfo
 
         For Each file In listfil
@@ -612,8 +612,8 @@ Module Module3
         ' columns not sortable.
         Electronics.ListFind.SelectedIndex = Electronics.DataGridView1.CurrentCell.RowIndex
 
-        NameFiles5 = ""
-        NameFiles5 = Electronics.ListFind.Text
+        OpenedFileName3 = ""
+        OpenedFileName3 = Electronics.ListFind.Text
 
         If System.IO.File.Exists("C:\Copywriter_data\electronic\" & Electronics.ListFind.Text) = True Then
             Dim Chetch As New StreamReader("C:\Copywriter_data\electronic\" & Electronics.ListFind.Text)
@@ -762,15 +762,15 @@ Module Module3
             If System.IO.File.Exists(Electronics.txtPicCover.Text) = True Then
                 ' FileMode.Open raises if the file disappears after the Exists check. ImageOpen3
                 ' has no handler, so that error goes to the caller.
-                Dim streamifile As New System.IO.FileStream(Electronics.txtPicCover.Text, IO.FileMode.Open)
-                Dim Image2 As Image
+                Dim imageStream As New System.IO.FileStream(Electronics.txtPicCover.Text, IO.FileMode.Open)
+                Dim picture As Image
                 ' A file that is not an image raises in FromStream; the stream is closed all the same.
                 Try
-                    Image2 = System.Drawing.Image.FromStream(streamifile)
+                    picture = System.Drawing.Image.FromStream(imageStream)
                 Finally
-                    streamifile.Close()
+                    imageStream.Close()
                 End Try
-                Electronics.PictureBox1.Image = Image2
+                Electronics.PictureBox1.Image = picture
             Else
                 Electronics.lblNoFile.Visible = True
                 Electronics.PictureBox1.Image = Nothing
@@ -861,8 +861,8 @@ Module Module3
                 Electronics.ListCategory2.Items.Clear()
                 Electronics.ListCategory3.Items.Clear()
                 SetLabels()
-                ' False makes the next save create a new file instead of reusing NameFiles5, which
-                ' still names the deleted file.
+                ' False makes the next save create a new file instead of reusing OpenedFileName3,
+                ' which still names the deleted file.
                 NameopenedF3 = False
             Case vbNo
 
@@ -892,7 +892,7 @@ Module Module3
             dgvSix = AddElement.TextBox6.Text
             dgvSeven = AddElement.TextBox7.Text
 
-            ' True makes SaveArticlesMainData3 overwrite NameFiles5 and keep the creation stamp.
+            ' True makes SaveArticlesMainData3 overwrite OpenedFileName3 and keep the creation stamp.
             NameopenedF3 = True
 
             SaveArticlesMainData3()
@@ -926,17 +926,17 @@ Module Module3
         GetVreme3()
 
 
-        ' NameopenedF3 chooses between overwriting and creating. True reuses NameFiles5, the file
-        ' DataRead3 opened from the grid. False builds a new name from "electronic-" and symbolchr
-        ' as set by GenerateName.
+        ' NameopenedF3 chooses between overwriting and creating. True reuses OpenedFileName3, the
+        ' file DataRead3 opened from the grid. False builds a new name from "electronic-" and
+        ' symbolchr as set by GenerateName.
         If NameopenedF3 = True Then
-            NameFiles4 = NameFiles5
+            SaveFileName3 = OpenedFileName3
         End If
 
         If NameopenedF3 = False Then
             GenerateName()
             ' The ".dat" ending is required because GetDatFiles3 lists only "*.dat" files.
-            NameFiles4 = "electronic-" & symbolchr & ".dat"
+            SaveFileName3 = "electronic-" & symbolchr & ".dat"
         End If
 
         ' CheckBox1 gives 1 and CheckBox2 gives 2, neither gives 0. If both are checked, 2 wins
@@ -1001,13 +1001,13 @@ Module Module3
         ' This StreamWriter constructor replaces an existing file of the same name and writes
         ' UTF-8, which StreamReader reads by default, so the Cyrillic text survives the round
         ' trip.
-        Dim Shtamp15 As New StreamWriter("C:\Copywriter_data\electronic\" & NameFiles4)
+        Dim Shtamp15 As New StreamWriter("C:\Copywriter_data\electronic\" & SaveFileName3)
         Shtamp15.WriteLine(savedata4)
         Shtamp15.Close()
         GetDatFiles3()
         ' The saved file is now the open record, so a following save or edit rewrites it and
         ' keeps its creation stamp.
-        NameFiles5 = NameFiles4
+        OpenedFileName3 = SaveFileName3
         Electronics.ToolStripStatusLabel4.Text = CreateDate3
         NameopenedF3 = True
 
@@ -1035,8 +1035,8 @@ Module Module3
 
         AddDescr.ComboBox1.Items.Clear()
         On Error Resume Next
-        Dim jolkkast As New DirectoryInfo("C:\Copywriter_data\electronic\library\")
-        Dim listfil As FileInfo() = jolkkast.GetFiles("*.dat")
+        Dim folder As New DirectoryInfo("C:\Copywriter_data\electronic\library\")
+        Dim listfil As FileInfo() = folder.GetFiles("*.dat")
         Dim file As FileInfo
 
         For Each file In listfil

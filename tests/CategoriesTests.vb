@@ -43,9 +43,9 @@ Public Class CategoriesTests
 
     Private Sub Reopen()
         Cats.Close()
-        Assert.False(FormsOpen)
+        Assert.False(CategoriesOpen)
         Cats.Show()
-        Assert.True(FormsOpen)
+        Assert.True(CategoriesOpen)
     End Sub
 
     <Fact>
@@ -228,10 +228,10 @@ Public Class CategoriesTests
         p.btnSaveP.PerformClick()
         Dim saved = Pairs(p.ListProducer, p.ListProdCode)
         p.Close()
-        Assert.False(FormsOpen2)
+        Assert.False(ProducersOpen)
 
         Forms.FormProducers.Show()
-        Assert.True(FormsOpen2)
+        Assert.True(ProducersOpen)
         Assert.Equal({"Тесла", p.ListProdCode.Items(0), "Philips", philips}, saved)
         Assert.Equal(saved, Lines("C:\Copywriter_data\producers.dat"))
         Assert.Equal(saved, Pairs(Forms.FormProducers.ListProducer, Forms.FormProducers.ListProdCode))

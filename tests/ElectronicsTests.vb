@@ -254,7 +254,7 @@ Public Class ElectronicsTests
         For Each clicks In {1, 2}
             GetType(DataGridView).GetMethod("OnColumnHeaderMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(el.DataGridView1, {header})
             ClickRow("C1")
-            Assert.Equal("electronic-b.dat", NameFiles5)
+            Assert.Equal("electronic-b.dat", OpenedFileName3)
         Next
         OnModal(Click("Yes"))
         el.btnDelete.PerformClick()

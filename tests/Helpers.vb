@@ -35,8 +35,8 @@ Friend Module Helpers
         ' Dropping a form does not close it, so the flags its closing clears are reset here.
         BooksOpen = False
         ElectronicOpen = False
-        FormsOpen = False
-        FormsOpen2 = False
+        CategoriesOpen = False
+        ProducersOpen = False
         Seen.Clear()
         Steps.Clear()
         Watcher.Start()

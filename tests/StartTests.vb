@@ -16,7 +16,7 @@ Public Class StartTests
         For Each editor In {"FormBooks", "Electronics", "FormEditCategories", "FormProducers"}
             Assert.Equal(1, names.Where(Function(n) n = editor).Count())
         Next
-        Assert.True(BooksOpen And ElectronicOpen And FormsOpen And FormsOpen2)
+        Assert.True(BooksOpen And ElectronicOpen And CategoriesOpen And ProducersOpen)
 
         OnModal(Click("Yes"))
         Forms.Electronics.Close()
