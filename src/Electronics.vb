@@ -100,7 +100,6 @@ Public Class Electronics
         ' category filter.
         If Me.ListOpenCat1.SelectedIndex > 0 Then
             SearchElectronic = Me.ListOpenCat1.SelectedIndex
-            UCase(SearchElectronic)
             options = 9
             Call GetDatFiles3()
             Call LoadByCat()
@@ -137,7 +136,6 @@ Public Class Electronics
         ' An empty search box does nothing, and the grid keeps its rows.
         If Not Me.txtSearchElectronic.Text = "" Then
             SearchElectronic = Me.txtSearchElectronic.Text
-            UCase(SearchElectronic)
             Call GetDatFiles3()
             Call LoadByCat()
             Call SearchInEl()
@@ -151,7 +149,6 @@ Public Class Electronics
         ' only applies once a main category is chosen, and it lists only parts of that category.
         If Me.ListOpenCat1.SelectedIndex > 0 Then
             SearchElectronic = Me.ListOpenCat1.SelectedIndex & "/" & Me.ListOpenCat2.SelectedIndex
-            UCase(SearchElectronic)
             options = 10
             Call GetDatFiles3()
             Call LoadByCat()
@@ -288,7 +285,7 @@ Public Class Electronics
         Dim fs As System.IO.Stream
         ' The file is opened and closed at once, and only its path is kept.
         fs = OpenFileDialog1.OpenFile()
-        txtPicCover.Text = OpenFileDialog1.FileName.ToString()
+        txtPicCover.Text = OpenFileDialog1.FileName
 
         If (fs IsNot Nothing) Then
             fs.Close()
@@ -299,7 +296,7 @@ Public Class Electronics
 
         Dim fs As System.IO.Stream
         fs = OpenFileDialog2.OpenFile()
-        txtDataSheet.Text = OpenFileDialog2.FileName.ToString()
+        txtDataSheet.Text = OpenFileDialog2.FileName
 
         If (fs IsNot Nothing) Then
             fs.Close()
@@ -331,10 +328,6 @@ Public Class Electronics
             txtSearchElectronic.ForeColor = Color.Black
             txtSearchElectronic.BackColor = Color.White 'change the textbox cover back to normal
         End If
-    End Sub
-
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-
     End Sub
 
     Private Sub MnuCopyElectronicsPicsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuCopyElectronicsPicsToolStripMenuItem.Click

@@ -1,7 +1,5 @@
 Public Class FormBooks
 
-    Public SearchBook As String
-
 
     Private Sub FormBooks_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' The flag is cleared here and set again in Load.
@@ -11,7 +9,6 @@ Public Class FormBooks
 
     Private Sub FormBooks_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         On Error Resume Next
-        'Select Case
         Select Case MsgBox("Желаете ли да затворите Добавяне / Редактиране на Книги ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Copywriter")
 
             ' Any answer other than Yes or No leaves e.Cancel unchanged.
@@ -69,7 +66,6 @@ Public Class FormBooks
             Exit Sub
         Else
             SearchBooks = Me.txtSearchBook.Text
-            UCase(SearchBooks)
 
             GetDatFiles2()
 
@@ -296,7 +292,7 @@ Public Class FormBooks
             ' with the file highlighted.
             If System.IO.File.Exists(path02) = True Then
 
-                Shell("explorer /select," & path02, 1)
+                Shell("explorer /select," & path02, AppWinStyle.NormalFocus)
 
             End If
 
@@ -309,7 +305,7 @@ Public Class FormBooks
         Dim fs As System.IO.Stream
         ' The stream is opened and closed at once. Only the file name is kept.
         fs = OpenFileDialog1.OpenFile()
-        txtPicCover.Text = OpenFileDialog1.FileName.ToString
+        txtPicCover.Text = OpenFileDialog1.FileName
         If (fs IsNot Nothing) Then
             fs.Close()
         End If
@@ -322,20 +318,12 @@ Public Class FormBooks
         ' range is blocked.
         If Asc(e.KeyChar) < 44 Or Asc(e.KeyChar) > 57 Then e.Handled = True
         ' This runs after the range check so that backspace (8) is let through again.
-        If Asc(e.KeyChar) = 8 Then e.Handled = False 'ASCII number for backspace 
+        If e.KeyChar = ControlChars.Back Then e.Handled = False
         ' Slash (47) falls inside the allowed range, so it is blocked on its own. What remains is
         ' digits, comma, dot, minus and backspace.
         If Asc(e.KeyChar) = 47 Then e.Handled = True
     End Sub
 
-
-    Private Sub txtAnotation_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtAnotation.KeyPress
-
-    End Sub
-
-    Private Sub txtAnotation_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAnotation.TextChanged
-
-    End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 

@@ -139,7 +139,6 @@ Module Module2
         ' BooksList and ListFind are filled together, so the same index names the same book.
         FormBooks.ListFind.SelectedIndex = FormBooks.BooksList.SelectedIndex
 
-        OpenedFileName2 = ""
         OpenedFileName2 = FormBooks.ListFind.Text
 
         FormBooks.txtOpenFiles.Text = ""

@@ -8,18 +8,10 @@ Module Module3
 
     Public CreateDate3 As String
     Public UpdDate3 As String
-    Public elements11 As String
-    Public elements21 As String
-    Public getname3 As String
     Public ReadCat013 As String
     Public ReadCat023 As String
     Public ReadCat033 As String
     Public ReadCat043 As String
-    Public SelectInd013 As String
-    Public SelectInd023 As String
-    Public SelectInd033 As String
-    Public SelectInd043 As String
-    Public path03 As String
     Public SaveFileName3 As String
     Public OpenedFileName3 As String
     ''' <summary>
@@ -33,10 +25,8 @@ Module Module3
     Public SearchElectronic As String
     Public Search1 As Boolean = False
     Public Search2 As Boolean = False
-    Public SettOpen3 As Double
     Public filetocopy3 As String
     Public CountImage3 As String
-    Public fullPath3 As String
     Public NewCopy As String
     Public options As Integer
     Public savedata4 As String
@@ -93,12 +83,11 @@ Module Module3
     Function LoadSubType1() As Integer
 
         Electronics.ListOpenCat2.Items.Clear()
-        Dim selectedopencat1 As Integer = Electronics.ListOpenCat1.SelectedIndex
 
         ' Index 0 of ListOpenCat1 is the all-categories entry, so the case is the index minus one:
         ' Case 0 serves index 1. Index 0 gives -1, and types with no list of their own (such as
         ' 6 ВАРИСТОРИ) match no case, so the sub-list stays empty for them.
-        Select Case selectedopencat1 - 1
+        Select Case Electronics.ListOpenCat1.SelectedIndex - 1
             Case 0
                 Electronics.ListOpenCat2.Items.Add("SMD")
                 Electronics.ListOpenCat2.Items.Add("TH")
@@ -272,9 +261,8 @@ Module Module3
         ' The same table is repeated for AddElement.ComboBox1 with the same minus-one offset. Both
         ' tables must be changed together to keep the two pickers in step.
         AddElement.ComboBox2.Items.Clear()
-        Dim selectedopencat101 As Integer = AddElement.ComboBox1.SelectedIndex
 
-        Select Case selectedopencat101 - 1
+        Select Case AddElement.ComboBox1.SelectedIndex - 1
             Case 0
                 AddElement.ComboBox2.Items.Add("SMD")
                 AddElement.ComboBox2.Items.Add("TH")
@@ -583,8 +571,6 @@ Module Module3
             Electronics.txtOpenFiles.Text = Chetch.ReadToEnd()
             Chetch.Close()
             Electronics.txtOpenFiles.Select(0, 0)
-            getname3 = Electronics.txtOpenFiles.Lines(0)
-            UCase(getname3)
         End If
 
     End Function
@@ -596,8 +582,6 @@ Module Module3
             Electronics.txtOpenFiles.Text = Chetch.ReadToEnd()
             Chetch.Close()
             Electronics.txtOpenFiles.Select(0, 0)
-            getname3 = Electronics.txtOpenFiles.Lines(0)
-            UCase(getname3)
         End If
 
     End Function
@@ -612,7 +596,6 @@ Module Module3
         ' columns not sortable.
         Electronics.ListFind.SelectedIndex = Electronics.DataGridView1.CurrentCell.RowIndex
 
-        OpenedFileName3 = ""
         OpenedFileName3 = Electronics.ListFind.Text
 
         If System.IO.File.Exists("C:\Copywriter_data\electronic\" & Electronics.ListFind.Text) = True Then
@@ -645,11 +628,6 @@ Module Module3
         ReadCat023 = Electronics.txtOpenFiles.Lines(10)
         ReadCat033 = Electronics.txtOpenFiles.Lines(11)
         ReadCat043 = Electronics.txtOpenFiles.Lines(12)
-
-        SelectInd013 = Electronics.txtOpenFiles.Lines(13)
-        SelectInd023 = Electronics.txtOpenFiles.Lines(14)
-        SelectInd033 = Electronics.txtOpenFiles.Lines(15)
-        SelectInd043 = Electronics.txtOpenFiles.Lines(16)
 
         Electronics.ToolStripStatusLabel4.Text = Electronics.txtOpenFiles.Lines(17)
         Electronics.ToolStripStatusLabel6.Text = Electronics.txtOpenFiles.Lines(18)
@@ -1158,8 +1136,7 @@ Module Module3
 
             filetocopy3 = Electronics.txtOpenFiles.Lines(7)
 
-            fullPath3 = Electronics.txtOpenFiles.Lines(7)
-            Dim fileName As String = Path.GetFileName(fullPath3)
+            Dim fileName As String = Path.GetFileName(filetocopy3)
 
             NewCopy = "C:\Copywriter_data\electronic_images\" & fileName
 
